@@ -109,10 +109,12 @@ Class Form1
 
     Private Sub SerialPort1_DataReceived(sender As Object, e As SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         Try
-            ' DataReceived runs on a worker thread, so the text is marshalled to the UI thread
+            ' DataReceived runs on a worker thread, so each code is marshalled to the UI thread
             ' before any control is touched. ReadExisting can return several characters at once
-            ' (for example "12"), and such text matches no code in UpdateTextbox and is ignored.
-            Invoke(TextboxUpdaterDelegate, SerialPort1.ReadExisting())
+            ' (for example "12"), so each character is handed on as a code of its own.
+            For Each Code As Char In SerialPort1.ReadExisting()
+                Invoke(TextboxUpdaterDelegate, CStr(Code))
+            Next
         Catch ex As Exception
 
         End Try

@@ -39,3 +39,15 @@ Partial Friend NotInheritable Class MySettings
     End Property
 End Class
 End Namespace
+
+Namespace My
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module MySettingsProperty
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.QuizButtons.My.MySettings
+            Get
+                Return Global.QuizButtons.My.MySettings.Default
+            End Get
+        End Property
+    End Module
+End Namespace
