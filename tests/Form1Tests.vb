@@ -43,13 +43,6 @@ Public Class Form1Tests
         Next
     End Sub
 
-    Private Sub PickSound(Speaker As Button, FileName As String)
-        Answering(Sub(Dialog)
-                      Dialog.Controls.OfType(Of ComboBox)().First(Function(Box) Box.DropDownStyle = ComboBoxStyle.DropDown).Text = FileName
-                      Dialog.Controls.OfType(Of Button)().First(Function(Choice) Choice.Text = "Open").PerformClick()
-                  End Sub, AddressOf Speaker.PerformClick)
-    End Sub
-
     <Fact>
     Sub TeamPressLogsFirstPressAndBoldsOnlyThatTeam()
         ShowForm()
@@ -87,7 +80,10 @@ Public Class Form1Tests
     <Fact>
     Sub PickedSoundIsSavedAsThatTeamsLineAndCancelKeepsTheLines()
         ShowForm()
-        PickSound(TheForm.Team3Button, Sound)
+        Answering(Sub(Dialog)
+                      Dialog.Controls.OfType(Of ComboBox)().First(Function(Box) Box.DropDownStyle = ComboBoxStyle.DropDown).Text = Sound
+                      Dialog.Controls.OfType(Of Button)().First(Function(Choice) Choice.Text = "Open").PerformClick()
+                  End Sub, AddressOf TheForm.Team3Button.PerformClick)
         Assert.Equal({"", "", Sound, ""}, File.ReadAllLines(SettingsPath))
         Answering(Sub(Dialog) Dialog.Close(), AddressOf TheForm.Team1Button.PerformClick)
         Assert.Equal({"", "", Sound, ""}, File.ReadAllLines(SettingsPath))
