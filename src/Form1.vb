@@ -99,7 +99,12 @@ Class Form1
                 My.Computer.Keyboard.SendKeys(" ")
             End If
             If Not String.IsNullOrEmpty(TeamSounds(TeamNumber)) Then
-                My.Computer.Audio.Play(TeamSounds(TeamNumber))
+                ' A moved or unplayable sound file must not stop the press from being counted.
+                Try
+                    My.Computer.Audio.Play(TeamSounds(TeamNumber))
+                Catch ex As Exception
+
+                End Try
             End If
         Else
             StatusTextBox.AppendText("." & vbCrLf)
@@ -155,6 +160,7 @@ Class Form1
         Catch ex As Exception
             If TheWriter IsNot Nothing Then TheWriter.Close()
             If ThatFile IsNot Nothing Then ThatFile.Close()
+            MsgBox("Unable to save the team sounds!" & vbCrLf & ex.Message(), MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
 
