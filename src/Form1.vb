@@ -45,10 +45,10 @@ Class Form1
 
                 ReadFile = New FileStream(My.Application.Info.DirectoryPath & "\settings.txt", FileMode.Open)
                 TheReader = New StreamReader(ReadFile)
-                For Len As Integer = 1 To 4
+                For Team As Integer = 1 To 4
                     ' ReadLine returns Nothing past the end, so a short file leaves later teams
                     ' without a sound.
-                    TeamSounds(Len) = TheReader.ReadLine()
+                    TeamSounds(Team) = TheReader.ReadLine()
                 Next
                 TheReader.Close()
                 ReadFile.Close()
@@ -152,8 +152,8 @@ Class Form1
 
             ThatFile = New FileStream(My.Application.Info.DirectoryPath & "\settings.txt", FileMode.Create)
             TheWriter = New StreamWriter(ThatFile)
-            For Len As Integer = 1 To 4
-                TheWriter.WriteLine(TeamSounds(Len))
+            For Team As Integer = 1 To 4
+                TheWriter.WriteLine(TeamSounds(Team))
             Next
             TheWriter.Close()
             ThatFile.Close()
