@@ -125,16 +125,16 @@ Class Form1
         End Try
 
     End Sub
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Team1Button.Click
+    Private Sub Team1Button_Click(sender As Object, e As EventArgs) Handles Team1Button.Click
         EditAudio(1)
     End Sub
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Team2Button.Click
+    Private Sub Team2Button_Click(sender As Object, e As EventArgs) Handles Team2Button.Click
         EditAudio(2)
     End Sub
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Team3Button.Click
+    Private Sub Team3Button_Click(sender As Object, e As EventArgs) Handles Team3Button.Click
         EditAudio(3)
     End Sub
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Team4Button.Click
+    Private Sub Team4Button_Click(sender As Object, e As EventArgs) Handles Team4Button.Click
         EditAudio(4)
     End Sub
     Private Sub EditAudio(TeamNumber As Integer)
