@@ -146,20 +146,20 @@ Class Form1
         End If
         ' The file is rewritten even when the dialog is cancelled. It always holds four lines, one
         ' per team, in order.
-        Dim ThatFile As FileStream = Nothing
+        Dim WriteFile As FileStream = Nothing
         Dim TheWriter As StreamWriter = Nothing
         Try
 
-            ThatFile = New FileStream(My.Application.Info.DirectoryPath & "\settings.txt", FileMode.Create)
-            TheWriter = New StreamWriter(ThatFile)
+            WriteFile = New FileStream(My.Application.Info.DirectoryPath & "\settings.txt", FileMode.Create)
+            TheWriter = New StreamWriter(WriteFile)
             For Team As Integer = 1 To 4
                 TheWriter.WriteLine(TeamSounds(Team))
             Next
             TheWriter.Close()
-            ThatFile.Close()
+            WriteFile.Close()
         Catch ex As Exception
             If TheWriter IsNot Nothing Then TheWriter.Close()
-            If ThatFile IsNot Nothing Then ThatFile.Close()
+            If WriteFile IsNot Nothing Then WriteFile.Close()
             MsgBox("Unable to save the team sounds!" & vbCrLf & ex.Message(), MsgBoxStyle.Critical, "Error")
         End Try
     End Sub
